@@ -17,7 +17,9 @@ Module App
             Dim t As New Threading.Thread(Sub() TelmeRix.My.MyProject.Application.Run(New String() {}))
             t.IsBackground = True
             t.Start()
+            Dim deadline As Date = Date.Now.AddSeconds(30)
             While Application.OpenForms.Count = 0 OrElse Not Application.OpenForms(0).IsHandleCreated
+                If Date.Now > deadline Then Throw New TimeoutException("The main form did not open.")
                 Threading.Thread.Sleep(100)
             End While
             mainForm = Application.OpenForms(0)
