@@ -34,6 +34,15 @@ Module App
         l.Stop()
     End Function
 
+    ''' <summary>
+    ''' Picks the tab and the mode, and fills the keyword list.
+    ''' </summary>
+    Sub Setup(ByVal f As Form1, ByVal tab As TabPage, ByVal radio As RadioButton, ByVal list As String)
+        f.TabControl_targetPage.SelectedTab = tab
+        radio.Checked = True
+        f.TextBox_list.Text = list
+    End Sub
+
     Function OnUi(Of T)(ByVal f As Func(Of T)) As T
         Return CType(Form().Invoke(f), T)
     End Function
@@ -62,8 +71,9 @@ Module App
                                          b.Close()
                                          Return CStr(b.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(b))
                                      End Function)
-            If box = "" AndAlso box IsNot Nothing Then Exit Do
-            If box IsNot Nothing Then boxes.Add(box)
+            If box Is Nothing Then Continue Do
+            If box = "" Then Exit Do
+            boxes.Add(box)
         Loop While Date.Now < deadline
         Return boxes
     End Function

@@ -3,12 +3,6 @@
 ''' stand-in.
 ''' </summary>
 Public Class JobTests
-    Private Shared Sub Setup(ByVal f As Form1, ByVal tab As TabPage, ByVal radio As RadioButton, ByVal list As String)
-        f.TabControl_targetPage.SelectedTab = tab
-        radio.Checked = True
-        f.TextBox_list.Text = list
-    End Sub
-
     <Fact>
     Public Sub Start_OpensMainFormAndLoadsTemplates()
         Dim f As Form1 = App.Form()

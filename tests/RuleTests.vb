@@ -24,8 +24,7 @@ Public Class RuleTests
     Public Sub RangeStart_IsOneBasedAndRangeToEndsTheWalk()
         Dim f As Form1 = App.Form()
         Dim fetch = Function(from As String) OnUi(Function()
-                                                      f.TabControl_targetPage.SelectedTab = f.TabPage_sorry
-                                                      f.RadioButton_sorry_range.Checked = True
+                                                      Setup(f, f.TabPage_sorry, f.RadioButton_sorry_range, "")
                                                       f.TextBox_sorry_range_from.Text = from
                                                       f.TextBox_sorry_range_to.Text = "40"
                                                       f.optTarget.setOptions()
@@ -49,10 +48,7 @@ Public Class RuleTests
     Public Sub FailedPage_EndsTheWalkAndWritesWhatItHas()
         Dim site As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Try
-            Dim boxes = App.Run(Sub(f)
-                                    f.TabControl_targetPage.SelectedTab = f.TabPage_entry
-                                    f.RadioButton_entry_all.Checked = True
-                                End Sub,
+            Dim boxes = App.Run(Sub(f) Setup(f, f.TabPage_entry, f.RadioButton_entry_all, ""),
                                 Sub() Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & FreePort()))
             Assert.Equal(2, boxes.Count)
             Assert.StartsWith("Web access error! [http://joysound.com/ex/utasuki/request/entry.htm?sortkey=8&offset=20]", boxes(0))
@@ -65,11 +61,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub EmptyKeywordList_EndsASearchWithAnError()
-        Dim boxes = App.Run(Sub(f)
-                                f.TabControl_targetPage.SelectedTab = f.TabPage_entry
-                                f.RadioButton_entry_title.Checked = True
-                                f.TextBox_list.Text = vbCrLf
-                            End Sub)
+        Dim boxes = App.Run(Sub(f) Setup(f, f.TabPage_entry, f.RadioButton_entry_title, vbCrLf))
         Assert.Equal(2, boxes.Count)
         Assert.StartsWith("Web access error!", boxes(0))
         Assert.Equal("0件", boxes(1))
