@@ -248,25 +248,26 @@ Module Main
         ' (code page 932) and HTML uses UTF-8. Only the HTML gets the header and footer templates.
         Try
             Dim currentPath As String = My.Application.Info.DirectoryPath.ToString
-            Dim sw_tab As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.txt", False, enc_SJIS)
-            Dim sw_csv As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.csv", False, enc_SJIS)
-            Dim sw_html As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.html", False, enc_UTF8)
-            sw_html.WriteLine(Parse.getOutStrH(Output.outFormat.html))
-            ' Row numbers start at 1 and fill @@count@@ and the odd/even class. After the loop, i
-            ' - 1 is the number of rows written.
-            Dim i As Integer = 1
-            For Each it As Parse.item In it_list
-                sw_tab.WriteLine(it.getOutStrB(Output.outFormat.tab, i))
-                sw_csv.WriteLine(it.getOutStrB(Output.outFormat.csv, i))
-                sw_html.WriteLine(it.getOutStrB(Output.outFormat.html, i))
-                i = i + 1
+            Using sw_tab As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.txt", False, enc_SJIS),
+                sw_csv As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.csv", False, enc_SJIS),
+                sw_html As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.html", False, enc_UTF8)
+                sw_html.WriteLine(Parse.getOutStrH(Output.outFormat.html))
+                ' Row numbers start at 1 and fill @@count@@ and the odd/even class. After the loop, i
+                ' - 1 is the number of rows written.
+                Dim i As Integer = 1
+                For Each it As Parse.item In it_list
+                    sw_tab.WriteLine(it.getOutStrB(Output.outFormat.tab, i))
+                    sw_csv.WriteLine(it.getOutStrB(Output.outFormat.csv, i))
+                    sw_html.WriteLine(it.getOutStrB(Output.outFormat.html, i))
+                    i = i + 1
 
-            Next
-            sw_html.WriteLine(Parse.getOutStrF(Output.outFormat.html))
-            sw_tab.Close()
-            sw_csv.Close()
-            sw_html.Close()
-            MsgBox((i - 1) & "件")
+                Next
+                sw_html.WriteLine(Parse.getOutStrF(Output.outFormat.html))
+                sw_tab.Close()
+                sw_csv.Close()
+                sw_html.Close()
+                MsgBox((i - 1) & "件")
+            End Using
         Catch ex As Exception
             MsgBox("file output error!!" + vbCrLf + ex.Message)
         End Try

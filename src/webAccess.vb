@@ -25,12 +25,13 @@ Module webAccess
             ' GetResponse also throws on HTTP error statuses, so they too end in the message box
             ' and Nothing, which stops the walk.
             Dim req As Net.HttpWebRequest = HttpWebRequest.Create(url)
-            Dim res As Net.HttpWebResponse = req.GetResponse()
-            Dim stream As IO.Stream = res.GetResponseStream()
-            Dim sr As IO.StreamReader = New IO.StreamReader(stream, Text.Encoding.UTF8)
-            s = sr.ReadToEnd()
-            sr.Close()
-            stream.Close()
+            Using res As Net.HttpWebResponse = req.GetResponse()
+                Dim stream As IO.Stream = res.GetResponseStream()
+                Dim sr As IO.StreamReader = New IO.StreamReader(stream, Text.Encoding.UTF8)
+                s = sr.ReadToEnd()
+                sr.Close()
+                stream.Close()
+            End Using
         Catch ex As Exception
             MsgBox("Web access error! [" + url + "]" + vbCrLf + ex.Message)
             Return Nothing
