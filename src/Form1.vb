@@ -113,7 +113,7 @@ Public Class Form1
         ' Options must be read before Main.init receives them.
         optTarget.setOptions()
         Main.init(Me.optTarget)
-        Me.TextBox_log.AppendText("--- start " & Date.Now.ToString & Chr(13) & Chr(10))
+        Me.TextBox_log.AppendText("--- start " & Date.Now.ToString & vbCrLf)
         Me.Timer1.Enabled = True
         ' Restarting here makes the first request wait the full gap too.
         Me.time_limiter.Reset()
@@ -129,7 +129,7 @@ Public Class Form1
         Me.Button_stop.Enabled = False
         ' Runs on both a normal end and Stop, so whatever was collected so far is written out.
         Main.writeInfo(Main.it_list)
-        Me.TextBox_log.AppendText("--- end " & Date.Now.ToString & Chr(13) & Chr(10))
+        Me.TextBox_log.AppendText("--- end " & Date.Now.ToString & vbCrLf)
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The stopwatch is reset after every request, so this measures only the time since the
