@@ -163,8 +163,7 @@ Module Main
 
     Private Function get_url_entry_offset(ByVal offset As Integer) As String
         ' entry already ends with "offset=", so the number is appended directly.
-        Dim txt As String = entry & offset
-        Return txt
+        Return entry & offset
     End Function
 
     Private Function get_url_sorry_offset(ByVal offset As Integer) As String
@@ -175,11 +174,11 @@ Module Main
     Private Function get_base_url() As String
         Select Case optT.targetPage
             Case Form1.optionTarget.TARGET_PAGE.entry
-                Return entry_search.ToString
+                Return entry_search
             Case Form1.optionTarget.TARGET_PAGE.sorry
-                Return sorry.ToString
+                Return sorry
             Case Form1.optionTarget.TARGET_PAGE.ranking
-                Return url_ranking.ToString
+                Return url_ranking
             Case Else
         End Select
         Return ""
@@ -247,7 +246,7 @@ Module Main
         ' Overwrites three files in the program folder on each call. Tab and CSV use Shift_JIS
         ' (code page 932) and HTML uses UTF-8. Only the HTML gets the header and footer templates.
         Try
-            Dim currentPath As String = My.Application.Info.DirectoryPath.ToString
+            Dim currentPath As String = My.Application.Info.DirectoryPath
             Using sw_tab As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.txt", False, enc_SJIS),
                 sw_csv As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.csv", False, enc_SJIS),
                 sw_html As IO.StreamWriter = New IO.StreamWriter(currentPath + "\mjw_out1.html", False, enc_UTF8)
